@@ -198,14 +198,16 @@ nocode:
             Exit Sub
         End If
         txt.Text = System.IO.File.ReadAllText(OpenFile.FileName)
-        ' The last part of the path is the bare file name.
-        Dim ar() As String = OpenFile.FileName.Split("\")
-        ' The first underscore part is looked up in Maker_Pre and the second in Commands. A miss
-        ' gives -1, which set_maker and set_type ignore.
+        ' The last part of the path is the bare file name. Under Mono the file dialogs give "/" paths.
+        Dim ar() As String = OpenFile.FileName.Split("\"c, "/"c)
+        ' The first underscore part is looked up in Maker_Pre. The type follows it with its spaces as
+        ' underscores and one underscore after it, as the save handler proposes. "Event Command"
+        ' comes before "Event" in Commands, so the first fitting type is the longest. A miss gives
+        ' -1, which set_maker and set_type ignore.
         Dim pre() As String = ar(ar.Length - 1).Split("_")
         If pre.Length > 1 Then
             set_maker(Array.IndexOf(Maker_Pre, pre(0)))
-            set_type(Array.IndexOf(Commands, pre(1)))
+            set_type(Array.FindIndex(Commands, Function(c) ar(ar.Length - 1).StartsWith(pre(0) & "_" & c.Replace(" ", "_") & "_")))
         End If
         MsgBox(lang(6, l) & " """ & OpenFile.FileName & """ " & lang(8, l), MsgBoxStyle.Information)
 

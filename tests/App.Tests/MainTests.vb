@@ -105,6 +105,23 @@ Public Class MainTests
         Assert.Single(Answer(Sub() f.EventSpeichernToolStripMenuItem.PerformClick(), ok:=False))
     End Sub
 
+    <Fact> Sub LoadEventRestoresMakerAndTypeFromTheSavedName()
+        f.opt_maker_1.Checked = True
+        f.txt.Text = "6,7"
+        Answer(Sub() f.EventSpeichernToolStripMenuItem.PerformClick())
+        f.opt_maker_0.Checked = True
+        f.opt_type_2.Checked = True
+        f.OpenFile.FileName = f.SaveFile.FileName
+        Dim said = Answer(Sub() f.EventLadenToolStripMenuItem.PerformClick())
+        Assert.Equal("Datei: """ & f.OpenFile.FileName & """ geladen", said.Last)
+        Assert.True(f.opt_maker_1.Checked AndAlso f.opt_type_1.Checked)
+        f.OpenFile.FileName = Path.Combine(Dir, "ZZ_Map.txt")
+        File.WriteAllText(f.OpenFile.FileName, "8")
+        Answer(Sub() f.EventLadenToolStripMenuItem.PerformClick())
+        Assert.Equal("8", f.txt.Text)
+        Assert.True(f.opt_maker_1.Checked AndAlso f.opt_type_1.Checked)
+    End Sub
+
     <Fact> Sub ExitAndTrayExitCloseTheProgram()
         f.BeendenToolStripMenuItem.PerformClick()
         Assert.True(f.IsDisposed)
