@@ -122,6 +122,31 @@ Public Class MainTests
         Assert.True(f.opt_maker_1.Checked AndAlso f.opt_type_1.Checked)
     End Sub
 
+    <Fact> Sub ProgramFolderStartsExplorerWithIt()
+        Dim bin = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), "explorer-stand-in")).FullName
+        Dim explorer = Path.Combine(bin, "explorer.exe")
+        File.Delete(explorer & ".arg")
+        File.WriteAllText(explorer, "#!/bin/sh" & vbLf & "echo ""$1"" > ""$0.tmp"" && mv ""$0.tmp"" ""$0.arg""" & vbLf)
+        Process.Start("chmod", "+x " & explorer).WaitForExit()
+        Environment.SetEnvironmentVariable("PATH", bin & ":" & Environment.GetEnvironmentVariable("PATH"))
+        f.ProgrammordnerToolStripMenuItem.PerformClick()
+        Dim sw = Stopwatch.StartNew()
+        Do Until File.Exists(explorer & ".arg") OrElse sw.ElapsedMilliseconds > 5000
+        Loop
+        Assert.Equal(Dir & vbLf, File.ReadAllText(explorer & ".arg"))
+    End Sub
+
+    <Fact> Sub ReadMeIsBesideTheProgramAndMissedWhenGone()
+        Dim readme = Path.Combine(Dir, "ReadMe.txt")
+        Assert.True(File.Exists(readme))
+        File.Move(readme, readme & ".away")
+        Try
+            Assert.StartsWith("Die ReadMe konnte", Answer(Sub() f.ReadMeToolStripMenuItem.PerformClick()).Single)
+        Finally
+            File.Move(readme & ".away", readme)
+        End Try
+    End Sub
+
     <Fact> Sub ExitAndTrayExitCloseTheProgram()
         f.BeendenToolStripMenuItem.PerformClick()
         Assert.True(f.IsDisposed)
