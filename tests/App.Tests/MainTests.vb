@@ -44,10 +44,11 @@ Public Class MainTests
     End Sub
 
     <Theory, InlineData(Nothing), InlineData("x"), InlineData("5")>
-    Sub OptionsMissingOrNoLanguageLeaveItUnchanged(opt As String)
+    Sub NoSplashAndOptionsMissingOrNoLanguageLeaveItUnchanged(opt As String)
         Dispose()
         If opt IsNot Nothing Then File.WriteAllText(Me.Opt, opt)
         Start()
+        Assert.False(My.MyProject.Forms.frmStart.Visible)
         Assert.Equal(-1, f.com_lang.SelectedIndex)
         Assert.Equal("Lesen", f.cmd_read.Text)
     End Sub
