@@ -272,18 +272,20 @@ nocode:
 
     Private Sub ChrToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChrToolStripMenuItem.Click
         On Error GoTo nocode
-        ' Every number is appended to the text box one at a time, so inputs above 20000 characters
-        ' ask for confirmation first.
+        ' Every number is appended to the text one at a time, so inputs above 20000 characters ask
+        ' for confirmation first.
         If Len(txt.Text) > 20000 Then
             If MsgBox(lang(10, l), MsgBoxStyle.YesNo + MsgBoxStyle.Critical + MsgBoxStyle.Question) = MsgBoxResult.No Then Exit Sub
         End If
         Dim stB1() As String = txt.Text.Split(",")
         Dim chr As Integer
-        txt.Text = ""
+        Dim s As String = ""
         For Each chr In stB1
-            ' A part that is not a number throws, which leads to the lang(11) message.
-            txt.Text += ChrW(chr)
+            ' A part that is not a number throws, which leads to the lang(11) message and leaves the
+            ' box as it was.
+            s += ChrW(chr)
         Next
+        txt.Text = s
         Exit Sub
 nocode:
         MsgBox(lang(11, l), MsgBoxStyle.Exclamation)

@@ -210,6 +210,7 @@ Public Class MainTests
     <Fact> Sub ChrRefusesNonNumbersAndAsksBeforeLongText()
         f.txt.Text = "72,x"
         Assert.StartsWith("Der Text muss", Answer(Sub() f.ChrToolStripMenuItem.PerformClick()).Single)
+        Assert.Equal("72,x", f.txt.Text)
         Dim text = String.Join(",", Enumerable.Repeat("72", 7000))
         f.txt.Text = text
         Assert.StartsWith("Der Code ist ziemlich lang", Answer(Sub() f.ChrToolStripMenuItem.PerformClick(), ok:=False).Single)
