@@ -60,7 +60,7 @@ nocode:
         If IntBetween(makertype, 0, 2) Then set_maker(makertype)
         Select Case makertype
             Case -1
-                i = 5
+                i = -1
             Case 0
                 i = Array.IndexOf(RMXPStrings, datastring)
             Case 1
