@@ -361,14 +361,12 @@ namespace Mex
 
         private void glControl1_KeyDown(object sender, KeyEventArgs e)
         {
-            bool Frame;
-            Frame = true;
             switch (e.KeyCode)
             {
                 case Keys.Space:
                     // Each Space press resets the interval to 100 ms, which discards any speed set
                     // with +/-.
-                    timer1.Interval = 100; if (timer1.Enabled == Frame) timer1.Enabled = false;
+                    timer1.Interval = 100; if (timer1.Enabled) timer1.Enabled = false;
                     else timer1.Enabled = true;
                     break;
                 case Keys.PageUp:
