@@ -89,9 +89,9 @@ namespace Mex
 
       }
 
-      protected override void Dispose(bool e)
+      protected override void Dispose(bool disposing)
       {
-         if (e == true)
+         if (disposing)
             try{DisposeComponents();}
             finally  {base.Dispose(true);}
          else base.Dispose(false);
