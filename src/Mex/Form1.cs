@@ -245,7 +245,7 @@ namespace Mex
                 GL.Color3(1.0, 1.0, 1.0);
             }
             // The rocker arm end sits at radius 20, angle Q + 190°, about the pivot (90, 45). The
-            // same point is recomputed at 235 and 312 and must stay in step with it.
+            // same point is recomputed twice further down and must stay in step with it.
             X = 20 * Math.Cos(Q * Math.PI / 180 + Math.PI + (10 * Math.PI) / 180);
             Y = 20 * Math.Sin(Q * Math.PI / 180 + Math.PI + (10 * Math.PI) / 180);
             Module1.fp(90 + X, 45 + Y, 5);
@@ -314,7 +314,7 @@ namespace Mex
             Y = (35) * Math.Sin(Q * Math.PI / 180 + Math.PI / 2);
             Module1.fp(90 + X, 45 + Y, 2.5);
             GL.Begin(BeginMode.Polygon);
-            // AngleX/AngleY still hold the crank pin from the block at 170, because later code
+            // AngleX/AngleY still hold the crank pin from the crank block above, because later code
             // writes only AngleZ/AngleD and X/Y. Assigning AngleX or AngleY between there and here
             // would detach the connecting rod from the pin.
             GL.Vertex2(15 + AngleX, 25 + AngleY + 1);
