@@ -294,9 +294,7 @@ nocode:
     Private Sub LängeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LängeToolStripMenuItem.Click
         On Error Resume Next
         Dim ss() As String = txt.Text.Split(",")
-        Dim iLen As Integer = ss.Length
-        Dim sLen As String = iLen.ToString
-        MsgBox(lang(12, l) & Len(txt.Text) & vbNewLine & lang(13, l) & sLen, MsgBoxStyle.Information)
+        MsgBox(lang(12, l) & Len(txt.Text) & vbNewLine & lang(13, l) & ss.Length, MsgBoxStyle.Information)
     End Sub
 
     Private Sub ÜberToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ÜberToolStripMenuItem.Click
