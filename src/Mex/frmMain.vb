@@ -37,17 +37,17 @@ Public Class frmMain
         On Error GoTo nocode
         Dim makertype As Integer = -1
         Dim da As New MemoryStream
-        Dim da2 As String = GetDataString()
+        Dim datastring As String = GetDataString()
         ' These checks run in order, so a later match overrides an earlier one. makertype stays -1
         ' when no prefix matches.
-        If da2.IndexOf("RPGXP") > -1 Then makertype = 0
-        If da2.IndexOf("RPGVX") > -1 Then makertype = 1
-        If da2.IndexOf("Format") > -1 Then makertype = 2
-        automatik(makertype, da2)
+        If datastring.IndexOf("RPGXP") > -1 Then makertype = 0
+        If datastring.IndexOf("RPGVX") > -1 Then makertype = 1
+        If datastring.IndexOf("Format") > -1 Then makertype = 2
+        automatik(makertype, datastring)
 
         ' The bytes stored under that format name are read back as a MemoryStream. Each byte
         ' becomes one number in the text box, so every value lies in 0 to 255.
-        da = Clipboard.GetData(da2)
+        da = Clipboard.GetData(datastring)
         Dim ba() As Byte = da.ToArray
         txt.Text = array_to_s(ba)
         Exit Sub
